@@ -112,8 +112,8 @@ Public Class Form1Tests
         End Using
     End Sub
 
-    Private Sub Convert(choice As String, input As String, ParamArray answers As String())
-        Using dialogs As New Dialogs({choice, "OK"}.Concat(answers).Concat({Nothing, "No"}).ToArray())
+    Private Sub Convert(choice As String, input As String)
+        Using dialogs As New Dialogs(choice, "OK", Nothing, "OK", Nothing, "No")
             Dim form = Opened()
             form.Controls("TxtFilePath").Text = input
             form.BtnConvert.PerformClick()
@@ -128,7 +128,7 @@ Public Class Form1Tests
             word.AddMainDocumentPart().Document = New W.Document(New W.Body(
                 New W.Paragraph(New W.Run(New W.Text("Halo dunia"))), New W.Paragraph(New W.Run(New W.Text("Baris kedua")))))
         End Using
-        Convert("1", docx, Nothing, "OK")
+        Convert("1", docx)
         Using pdf = PdfDocument.Open(Path.Combine(folder, "report.pdf"))
             Dim text = String.Join(" ", pdf.GetPages().SelectMany(Function(p) p.GetWords()).Select(Function(w) w.Text))
             Assert.Equal("Halo dunia Baris kedua", text)
@@ -137,7 +137,7 @@ Public Class Form1Tests
 
     <Fact>
     Sub DocxToPdfReportsAMissingFileAndWritesNothing()
-        Convert("1", Path.Combine(folder, "missing.docx"), Nothing, "OK")
+        Convert("1", Path.Combine(folder, "missing.docx"))
         Assert.Empty(Directory.GetFiles(folder))
     End Sub
 
@@ -150,7 +150,7 @@ Public Class Form1Tests
         page.AddText("Baris kedua", 12, New Core.PdfPoint(50, 680), font)
         Dim pdfPath = Path.Combine(folder, "scan.pdf")
         File.WriteAllBytes(pdfPath, builder.Build())
-        Convert("2", pdfPath, Nothing, "OK")
+        Convert("2", pdfPath)
         Using word = WordprocessingDocument.Open(Path.Combine(folder, "scan.docx"), False)
             Dim paragraphs = word.MainDocumentPart.Document.Body.Elements(Of W.Paragraph)().Select(Function(p) p.InnerText)
             Assert.Equal({"Baris pertama", "Baris kedua"}, paragraphs)
@@ -159,7 +159,7 @@ Public Class Form1Tests
 
     <Fact>
     Sub PdfToDocxWithTheFirstPathTextReportsAndWritesNothing()
-        Convert("2", "Display", Nothing, "OK")
+        Convert("2", "Display")
         Assert.False(File.Exists("Display.docx"))
     End Sub
 End Class
