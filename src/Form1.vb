@@ -122,10 +122,11 @@ Public Class Form1
             Dim outputDocxPath As String = Path.ChangeExtension(filePath, ".docx")
 
             ' Membuka file PDF
-            Dim pdfDoc As New Aspose.Pdf.Document(filePath)
+            Using pdfDoc As New Aspose.Pdf.Document(filePath)
 
-            ' Metode konversi ke DOCX menggunakan Aspose.PDF
-            pdfDoc.Save(outputDocxPath, Aspose.Pdf.SaveFormat.DocX)
+                ' Metode konversi ke DOCX menggunakan Aspose.PDF
+                pdfDoc.Save(outputDocxPath, Aspose.Pdf.SaveFormat.DocX)
+            End Using
             MessageBox.Show("File berhasil dikonversi menjadi DOCX: " & outputDocxPath)
         Catch ex As Exception
             MessageBox.Show("Terjadi kesalahan: " & ex.Message, "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

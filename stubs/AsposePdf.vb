@@ -11,20 +11,28 @@ Namespace Aspose.Pdf
     End Enum
 
     Public Class Document
-        Private ReadOnly lines As New List(Of String)
+        Implements IDisposable
+        ' Like the library's document, this holds the PDF file open until it is disposed.
+        Private ReadOnly file As IO.FileStream
 
         Public Sub New(filename As String)
-            Using pdf = PdfDocument.Open(filename)
+            file = IO.File.OpenRead(filename)
+        End Sub
+
+        Public Sub Save(outputFileName As String, format As SaveFormat)
+            Dim lines As New List(Of String)
+            Using pdf = PdfDocument.Open(file)
                 For Each page In pdf.GetPages()
                     lines.AddRange(ContentOrderTextExtractor.GetText(page).Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries))
                 Next
             End Using
-        End Sub
-
-        Public Sub Save(outputFileName As String, format As SaveFormat)
             Using docx = WordprocessingDocument.Create(outputFileName, DocumentFormat.OpenXml.WordprocessingDocumentType.Document)
                 docx.AddMainDocumentPart().Document = New W.Document(New W.Body(lines.Select(Function(l) New W.Paragraph(New W.Run(New W.Text(l))))))
             End Using
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            file.Dispose()
         End Sub
     End Class
 End Namespace

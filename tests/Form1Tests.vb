@@ -151,6 +151,7 @@ Public Class Form1Tests
         Dim pdfPath = Path.Combine(folder, "scan.pdf")
         File.WriteAllBytes(pdfPath, builder.Build())
         Convert("2", pdfPath)
+        File.Open(pdfPath, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
         Using word = WordprocessingDocument.Open(Path.Combine(folder, "scan.docx"), False)
             Dim paragraphs = word.MainDocumentPart.Document.Body.Elements(Of W.Paragraph)().Select(Function(p) p.InnerText)
             Assert.Equal({"Baris pertama", "Baris kedua"}, paragraphs)
